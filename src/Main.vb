@@ -65,6 +65,7 @@ Public Class Main
 
         Try
             Denary = CLng(txtBox.Text)
+            If Denary <> CDbl(txtBox.Text) Then Throw New InvalidCastException
         Catch
             txtBox.Clear()
             txtBox.Focus()
@@ -72,8 +73,8 @@ Public Class Main
             Exit Sub
         End Try 'Error
 
-        ' 2 ^ 16 - 1 = 65535 is the largest value accepted.
-        If Not Denary > (2 ^ n) - 1 Then
+        ' 0 to 2 ^ 16 - 1 = 65535 are the values accepted.
+        If Not Denary > (2 ^ n) - 1 And Not Denary < 0 Then
             Do Until Denary = 0 Or n = -1
                 If Denary >= 2 ^ n Then
                     ' Binary holds the bits as decimal digits, so 5 becomes 100 + 1 = 101.

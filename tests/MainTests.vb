@@ -42,6 +42,7 @@ Public Class MainTests
 
     <Theory>
     <InlineData("65536", "65536", "This program can only handle up to 16bits")>
+    <InlineData("-5", "-5", "This program can only handle up to 16bits")>
     <InlineData("abc", "", "This is not a denary number")>
     Public Sub ToBinaryRejectsWhatItCannotConvert(ByVal text As String, ByVal kept As String, ByVal message As String)
         Using Form As Main = Shown(text)
