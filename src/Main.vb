@@ -92,7 +92,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub btnBin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNum.Click
+    Private Sub btnNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNum.Click
         'On Click
         If CheckNum() = False Then
             ToNum()
@@ -105,7 +105,7 @@ Public Class Main
         btnNum.Enabled = False
     End Sub
 
-    Private Sub btnNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBin.Click
+    Private Sub btnBin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBin.Click
         If CheckNum() = False Then
             ToBinary()
             btnBin.Enabled = False
